@@ -50,9 +50,9 @@ Partial Public Class all_forms
             writeFile.WriteLine(s_value)
 
             i = 2
-            ' Needs a value in column 1 of grid row 1. It also leaves the field i at 2 unless the
-            ' soil block below sets it to 0.
-            y(i) = Me.Crop_info.Item(1, i - 1).Value.ToString
+            ' The rotation's crop is the last grid row, row 0 when one crop is grown. This also
+            ' leaves the field i at 2 unless the soil block below sets it to 0.
+            y(i) = Me.Crop_info.Item(1, Crop_info.RowCount - 1).Value.ToString
             s_value = crop_name(2) & "," & vs(10) & "  " & y(2) & " " & vs(81)
             writeFile.WriteLine(s_value)
             s_value = ""
@@ -333,8 +333,8 @@ Partial Public Class all_forms
                     n_x(i_n_rotation) = N_max(ncrop)
 
                     If (n_n(i_n_rotation) = 0) Then
-                        n_n(i_n_rotation) = n_harv(i)
-                        n_x(i_n_rotation) = n_harv(i)
+                        n_n(i_n_rotation) = n_harv(i_n_rotation)
+                        n_x(i_n_rotation) = n_harv(i_n_rotation)
                     End If
                     'type of crop for rotation
                     crop_type(i_n_rotation) = type_crop(ncrop)

@@ -20,4 +20,100 @@ Public Class CropTabTests
         Assert.Equal("Monoammonium phosphate", form.price_dgv.Columns(0).ToolTipText)
         Assert.Equal("Rate (L/m3)", form.output_dgv.Columns(1).HeaderText)
     End Sub
+
+    <Fact>
+    Sub Picking_a_crop_shows_its_latin_name()
+        Dim form = Window.Open()
+        form.ComboBox1.SelectedItem = "Tomato"
+        Assert.Equal({"Solanum lycopersicum"}, form.ListBox3.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Sub Plus_adds_the_crop_and_soilless_keeps_the_substrate_row_and_the_crop()
+        Dim form = Window.Open()
+        Window.AddCrops(form, "Wheat", 0, "Potato", 0)
+        Dim row = form.Crop_info.Rows(1).Cells.Cast(Of DataGridViewCell)().Take(8).Select(Function(c) Convert.ToString(c.Value))
+        Assert.Equal({"Potato", "0", "0", " 75", " 100", "1.50", "0.24", "2.10"}, row)
+
+        form = Window.Open()
+        form.soilless_cb.Checked = True
+        Window.AddCrops(form, "Tomato", 0)
+        Assert.Equal({"Substrate", "Tomato"}, form.Crop_info.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells(0).Value.ToString()))
+        Assert.Equal("2.30", form.Crop_info.Item(5, 1).Value)
+    End Sub
+
+    <Fact>
+    Sub Lists_keep_one_item_ticked_and_the_strategy_is_forced_without_soil_P_and_K()
+        Dim form = Window.Open()
+        For Each list In {form.Option_NPK_clb, form.acid_clb}
+            list.SelectedIndex = 0
+            list.SelectedIndex = 2
+            Assert.Equal({2}, list.CheckedIndices.Cast(Of Integer)())
+        Next
+        form.strat.SelectedIndex = 1
+        Assert.Equal({3}, form.strat.CheckedIndices.Cast(Of Integer)())
+        Assert.Equal(3, form.strat.SelectedIndex)
+
+        form.P_soil.Value = 10
+        form.strat.SelectedIndex = 1
+        Assert.Equal({1}, form.strat.CheckedIndices.Cast(Of Integer)())
+    End Sub
+
+    <Fact>
+    Sub Play_gives_the_rotations_N_P_K_and_starts_output_csv()
+        ' Wheat after chickpea, by hand from fertilizer_1: dry matter 6000 * 0.88 = 5280, residue
+        ' 5280 * 0.55 / 0.45 = 6453.3; N = (10 + 1.2 * (5280 * 0.017 + 6453.3 * 0.0055)
+        ' - 0.9 * 0.5 * 6453.3 * 0.010 - 0.2 * (1800 * 0.030 + 6453.3 * 0.010) - 10) / 0.9 = 108.4;
+        ' P 12 lies between the target 10 and 20, so P = removal 5280 * 0.0038 + 6453.3 * 0.5 * 0.0007
+        ' = 22.3; K 150 is not below 150, so K = 5280 * 0.0045 + 6453.3 * 0.5 * 0.012 = 62.5.
+        Dim form = Window.TwoCropRotation()
+        Assert.Equal({"Wheat", " 6000", " 108", " 22", " 62"}, form.NPK_dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value.ToString()))
+        Assert.Equal(1, form.TabControl1.SelectedIndex)
+        Dim csv = Window.Csv()
+        Assert.StartsWith("FertiliCalc_Fertigate_v_1.2", csv)
+        Assert.Contains("*** Soil" & vbLf, csv)
+        Assert.Contains("Wheat,Yield  6000 kg/ha", csv)
+        Assert.Contains("P in soil  mg/kg  12", csv)
+        Assert.Contains("Soil type  Sandy loam", csv)
+        Assert.Contains("Strategy for P and K  Build-up & maintenance (reduced fertilizer)", csv)
+        Assert.Contains("With tillage", csv)
+    End Sub
+
+    <Fact>
+    Sub Play_takes_one_crop_and_soilless_to_their_row()
+        ' One wheat crop is its own previous crop; the 4th strategy takes its N 2.1 %: N = (10 + 1.2 *
+        ' (110.88 + 35.49) - 0.5 * 0.5 * 35.49 - 0.2 * (110.88 + 35.49) - 10) / 0.9 = 152.8, P and K
+        ' the removal.
+        Dim form = Window.Open()
+        Window.AddCrops(form, "Wheat", 6000)
+        form.Button2.PerformClick()
+        Assert.Equal({"Wheat", " 6000", " 153", " 22", " 62"}, form.NPK_dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value.ToString()))
+        Assert.Contains("Wheat,Yield  6000 kg/ha", Window.Csv())
+
+        ' Soilless tomato after the empty substrate row: no residue credit, base N or soil supply, so
+        ' N = 10 + 1.2 * (6000 * 0.023 + 4000 * 0.025) = 295.6; every residue is removed, so
+        ' P = 6000 * 0.004 + 4000 * 0.003 = 36 and K = 6000 * 0.037 + 4000 * 0.03 = 342.
+        form = Window.Open()
+        form.soilless_cb.Checked = True
+        Window.AddCrops(form, "Tomato", 100000)
+        form.Button2.PerformClick()
+        Assert.Equal({"Tomato", " 100000", " 296", " 36", " 342"}, form.NPK_dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value.ToString()))
+        Dim csv = Window.Csv()
+        Assert.Contains("*** Soilless", csv)
+        Assert.DoesNotContain("Soil type", csv)
+    End Sub
+
+    <Fact>
+    Sub A_crop_with_no_N_range_takes_its_own_N()
+        ' Lettuce has no N range, so strategy 2 takes its N 3.5 %: the heads hold 30000 * 0.05 *
+        ' 0.035 = 52.5 kg, and N = (10 + 1.2 * (52.5 + 11.25) - 0.5 * 0.5 * 2.06 - 0.2 * (89.76 +
+        ' 2.06) - 10) / 0.9 = 64.0.
+        Dim form = Window.Open()
+        Window.AddCrops(form, "Wheat", 6000, "Lettuce", 30000)
+        form.P_soil.Value = 30
+        form.K_soil.Value = 400
+        form.strat.SelectedIndex = 1
+        form.Button2.PerformClick()
+        Assert.Equal(" 64", form.NPK_dgv.Item(2, 0).Value)
+    End Sub
 End Class
