@@ -185,11 +185,11 @@ Partial Public Class all_forms
 
         ''''''''''''''''''''''''''''''''''''' LOOP for WRITING crops '''''''''''''''''''''''''''''''''''''''''''''
 
-        For j As Integer = 0 To output_dgv.Rows.Count - 2
+        For j As Integer = -1 To output_dgv.Rows.Count - 2
             Dim myarray(0 To (output_dgv.Columns.Count - 1)) As String
 
             'heading
-            If (j.Equals(0)) Then
+            If (j.Equals(-1)) Then
                 ' Declared with As Integer, this i is a new loop variable and leaves the field i
                 ' unchanged.
                 For i As Integer = 0 To (output_dgv.Columns.Count - 2)
@@ -238,7 +238,12 @@ Partial Public Class all_forms
 
         ' The relative name resolves against the current directory, and the file opens with the
         ' program the shell associates with it.
-        Process.Start("test.pdf")
+        Try
+            Process.Start("test.pdf")
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono 6.8 finds xdg-open for a document but never runs it, so it is called here.
+            Process.Start("xdg-open", "test.pdf")
+        End Try
 
     End Sub
 
@@ -251,7 +256,12 @@ Partial Public Class all_forms
             fs.Write(data, 0, data.Length)
         End Using
 
-        Process.Start("test1.pdf")
+        Try
+            Process.Start("test1.pdf")
+        Catch ex As System.ComponentModel.Win32Exception
+            ' Mono 6.8 finds xdg-open for a document but never runs it, so it is called here.
+            Process.Start("xdg-open", "test1.pdf")
+        End Try
 
     End Sub
 
