@@ -116,4 +116,33 @@ Public Class CropTabTests
         form.Button2.PerformClick()
         Assert.Equal(" 64", form.NPK_dgv.Item(2, 0).Value)
     End Sub
+
+    <Fact>
+    Sub Build_up_legume_fixation_and_burning_rules()
+        ' Strategy 1 on sand builds soil K from 50 up to 100 over i years until a year's dose is at
+        ' most 275: 10 * 1.68 * 0.3 * 1.1 * 50 = 277.2 / 2 = 138.6; P from 2 to 8 in one year:
+        ' 10 * 1.68 * 0.3 * 6 = 30.2.
+        Dim form = Window.Open()
+        Window.AddCrops(form, "Wheat", 6000, "Maize", 10000)
+        form.P_soil.Value = 2
+        form.K_soil.Value = 50
+        form.soil_type_num_cb.SelectedIndex = 0
+        form.strat.SelectedIndex = 0
+        form.Button2.PerformClick()
+        Assert.Equal({" 209", " 30", " 139"}, {form.NPK_dgv.Item(2, 0).Value, form.NPK_dgv.Item(3, 0).Value, form.NPK_dgv.Item(4, 0).Value})
+
+        ' Alfalfa fixes 90 % of its need with organic matter under 3 %: (10 + 1.2 * 362.1
+        ' - 0.25 * 10.5 - 0.2 * 121.4 - 10 - 391.1) / 0.9 = 18.4.
+        form = Window.Open()
+        Window.AddCrops(form, "Wheat", 6000, "Alfalfa", 12000)
+        form.Button2.PerformClick()
+        Assert.Equal(" 18", form.NPK_dgv.Item(2, 0).Value)
+
+        ' Burning the maize residue before wheat takes away its credit 0.5 * 0.5 * 6453.3 * 0.008.
+        form = Window.Open()
+        Window.AddCrops(form, "Maize", 10000, "Wheat", 6000)
+        form.Crop_info.Item(8, 0).Value = True
+        form.Button2.PerformClick()
+        Assert.Equal(" 156", form.NPK_dgv.Item(2, 0).Value)
+    End Sub
 End Class
