@@ -8,8 +8,6 @@ Namespace My.Resources
 
         Private resourceMan As Global.System.Resources.ResourceManager
 
-        Private resourceCulture As Global.System.Globalization.CultureInfo
-
         Friend ReadOnly Property ResourceManager() As Global.System.Resources.ResourceManager
             Get
                 If Object.ReferenceEquals(resourceMan, Nothing) Then
@@ -19,66 +17,57 @@ Namespace My.Resources
             End Get
         End Property
 
-        Friend Property Culture() As Global.System.Globalization.CultureInfo
-            Get
-                Return resourceCulture
-            End Get
-            Set(ByVal value As Global.System.Globalization.CultureInfo)
-                resourceCulture = value
-            End Set
-        End Property
-
         Friend ReadOnly Property combi_logo() As Global.System.Drawing.Bitmap
             Get
-                Return CType(ResourceManager.GetObject("combi_logo", resourceCulture), Global.System.Drawing.Bitmap)
+                Return CType(ResourceManager.GetObject("combi_logo"), Global.System.Drawing.Bitmap)
             End Get
         End Property
 
         Friend ReadOnly Property crop_names() As String
             Get
-                Return ResourceManager.GetString("crop_names", resourceCulture)
+                Return ResourceManager.GetString("crop_names")
             End Get
         End Property
 
         Friend ReadOnly Property crops_NPK_CaMgS() As String
             Get
-                Return ResourceManager.GetString("crops_NPK_CaMgS", resourceCulture)
+                Return ResourceManager.GetString("crops_NPK_CaMgS")
             End Get
         End Property
 
         Friend ReadOnly Property fertilizer_names() As String
             Get
-                Return ResourceManager.GetString("fertilizer_names", resourceCulture)
+                Return ResourceManager.GetString("fertilizer_names")
             End Get
         End Property
 
         Friend ReadOnly Property fertilizers() As String
             Get
-                Return ResourceManager.GetString("fertilizers", resourceCulture)
+                Return ResourceManager.GetString("fertilizers")
             End Get
         End Property
 
         Friend ReadOnly Property manual() As Byte()
             Get
-                Return CType(ResourceManager.GetObject("manual", resourceCulture), Byte())
+                Return CType(ResourceManager.GetObject("manual"), Byte())
             End Get
         End Property
 
         Friend ReadOnly Property reading() As Byte()
             Get
-                Return CType(ResourceManager.GetObject("reading", resourceCulture), Byte())
+                Return CType(ResourceManager.GetObject("reading"), Byte())
             End Get
         End Property
 
         Friend ReadOnly Property solubility() As String
             Get
-                Return ResourceManager.GetString("solubility", resourceCulture)
+                Return ResourceManager.GetString("solubility")
             End Get
         End Property
 
         Friend ReadOnly Property vs() As String
             Get
-                Return ResourceManager.GetString("vs", resourceCulture)
+                Return ResourceManager.GetString("vs")
             End Get
         End Property
     End Module
