@@ -238,13 +238,17 @@ Partial Public Class all_forms
 
         ' The relative name resolves against the current directory, and the file opens with the
         ' program the shell associates with it.
+        open_document("test.pdf")
+
+    End Sub
+
+    Private Sub open_document(fname As String)
         Try
-            Process.Start("test.pdf")
+            Process.Start(fname)
         Catch ex As System.ComponentModel.Win32Exception
             ' Mono 6.8 finds xdg-open for a document but never runs it, so it is called here.
-            Process.Start("xdg-open", "test.pdf")
+            Process.Start("xdg-open", fname)
         End Try
-
     End Sub
 
     Private Sub show_manual()
@@ -256,12 +260,7 @@ Partial Public Class all_forms
             fs.Write(data, 0, data.Length)
         End Using
 
-        Try
-            Process.Start("test1.pdf")
-        Catch ex As System.ComponentModel.Win32Exception
-            ' Mono 6.8 finds xdg-open for a document but never runs it, so it is called here.
-            Process.Start("xdg-open", "test1.pdf")
-        End Try
+        open_document("test1.pdf")
 
     End Sub
 
