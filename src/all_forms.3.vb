@@ -89,6 +89,13 @@ Partial Public Class all_forms
         End Try
     End Sub
 
+    ' Under Mono the Control key alone, or a click on the current cell, starts editing the cell,
+    ' whose box then takes Ctrl+C and Ctrl+V. Edits start here only from a key pressed without
+    ' Control, as EditOnKeystroke means, so datagrid_KeyDown gets them.
+    Private Sub water_comp_dgv_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles water_comp_dgv.CellBeginEdit
+        e.Cancel = (Control.ModifierKeys And Keys.Control) <> 0 OrElse Control.MouseButtons <> MouseButtons.None
+    End Sub
+
     Private Sub PasteUnboundRecords()
         ' Any exception ends the paste quietly, and cells already written keep their new values.
         Try

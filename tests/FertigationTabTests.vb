@@ -23,15 +23,12 @@ Public Class FertigationTabTests
     <Fact>
     Sub Ctrl_C_and_Ctrl_V_copy_and_paste_the_water_row()
         Dim form = Window.TwoCropRotation()
-        Dim keyDown = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-        Clipboard.SetText("0.5" & vbTab & "1.2" & vbTab & "3" & vbCrLf)
-        form.water_comp_dgv.CurrentCell = form.water_comp_dgv.Item(1, 0)
-        keyDown.Invoke(form.water_comp_dgv, {New KeyEventArgs(Keys.Control Or Keys.V)})
-        Assert.Equal({"0", "0.5", "1.2", "3", "0"}, Row(form.water_comp_dgv, 0).Take(5))
+        Clipboard.SetText("1" & vbTab & "2" & vbTab & "4" & vbCrLf)
+        Window.ClickAndPress(form.water_comp_dgv, 0, 0, "keydown ctrl", "key v", "keyup ctrl")
+        Assert.Equal({"1", "2", "4", "0"}, Row(form.water_comp_dgv, 0).Take(4))
 
-        form.water_comp_dgv.CurrentCell = form.water_comp_dgv.Item(2, 0)
-        keyDown.Invoke(form.water_comp_dgv, {New KeyEventArgs(Keys.Control Or Keys.C)})
-        Assert.Contains("1.2", Clipboard.GetText())
+        Window.ClickAndPress(form.water_comp_dgv, 2, 0, "keydown ctrl", "key c", "keyup ctrl")
+        Assert.Equal("4", Clipboard.GetText())
     End Sub
 
     <Fact>

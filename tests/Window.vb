@@ -12,6 +12,8 @@ Module Window
         fertilizer_calc.My.MyProject.Forms.all_forms = Nothing
         Dim form = fertilizer_calc.My.MyProject.Forms.all_forms
         form.Show()
+        ' Each new window of a process opens lower on the screen; the program's one window is at the top.
+        form.Location = Point.Empty
         Application.DoEvents()
         Return form
     End Function
@@ -38,6 +40,27 @@ Module Window
         form.Button2.PerformClick()
         Return form
     End Function
+
+    ''' <summary>Lets the window take and paint what has come, as it does between a user's steps.</summary>
+    Sub Wait(seconds As Double)
+        Dim until = Date.Now.AddSeconds(seconds)
+        Do
+            Application.DoEvents()
+        Loop While Date.Now < until
+    End Sub
+
+    ''' <summary>Clicks a grid's cell and presses keys there on the test's display with Debian's
+    ''' xdotool, as a user does; the window takes each event as it comes.</summary>
+    Sub ClickAndPress(grid As DataGridView, column As Integer, row As Integer, ParamArray keys As String())
+        Wait(0.3)
+        Dim cell = grid.GetCellDisplayRectangle(column, row, False)
+        Dim middle = grid.PointToScreen(New Point(cell.X + cell.Width \ 2, cell.Y + cell.Height \ 2))
+        Dim xdotool = Process.Start("xdotool", $"mousemove {middle.X} {middle.Y} click 1 sleep 0.2 " & String.Join(" sleep 0.1 ", keys))
+        Do Until xdotool.HasExited
+            Wait(0.05)
+        Loop
+        Wait(0.3)
+    End Sub
 
     Function Csv() As String
         Return File.ReadAllText(Path.Combine(Folder, "output.csv"))
