@@ -352,10 +352,13 @@ Partial Public Class all_forms
         ' The capture is square, Me.Width on both sides, taken from the form's top-left corner. A
         ' form taller than it is wide loses its lower part.
         mPrintBitMap = New Bitmap(Me.Width, Me.Width)
-        Dim rect As New Rectangle()
-        rect.Width = Me.Width
-        rect.Height = Me.Width
-        Me.DrawToBitmap(mPrintBitMap, rect)
+        ' Mono's DrawToBitmap paints the form's background alone, without its controls, so the
+        ' window is copied from the screen as the user sees it: the part of the window that is on
+        ' the screen, as Mono's copy fails on any part that is not.
+        Using capture = Graphics.FromImage(mPrintBitMap)
+            Dim shown = Rectangle.Intersect(Bounds, Screen.FromControl(Me).Bounds)
+            capture.CopyFromScreen(shown.X, shown.Y, shown.X - Left, shown.Y - Top, shown.Size)
+        End Using
 
         mPrintDocument = New Printing.PrintDocument()
         mPrintDocument.DefaultPageSettings.Landscape = True

@@ -5,6 +5,7 @@ Public Class WindowTests
     Sub Print_previews_the_drawn_window_on_the_default_printer()
         Dim form = Window.TwoCropRotation()
         form.Button3c.PerformClick()
+        Window.Wait(0.5)
         Dim page = Window.Dialog(Sub() form.button_p.PerformClick(),
             Function(dialog)
                 Dim document = CType(dialog, PrintPreviewDialog).Document
@@ -15,8 +16,9 @@ Public Class WindowTests
                 document.Print()
                 Return preview.GetPreviewPageInfo().Single().Image
             End Function)
+        ' Tank 1's colour: only the results grid and its legend draw it, not the form's background.
         Dim bitmap As New Bitmap(page)
-        Assert.Contains(Enumerable.Range(0, bitmap.Width).SelectMany(Function(x) Enumerable.Range(0, bitmap.Height).Where(Function(y) y Mod 8 = 0).Select(Function(y) bitmap.GetPixel(x, y).ToArgb())), Function(argb) argb <> Color.White.ToArgb() AndAlso argb <> 0)
+        Assert.Contains(Enumerable.Range(0, bitmap.Width).SelectMany(Function(x) Enumerable.Range(0, bitmap.Height).Where(Function(y) y Mod 8 = 0).Select(Function(y) bitmap.GetPixel(x, y).ToArgb())), Function(argb) argb = Color.LightBlue.ToArgb())
     End Sub
 
     <Fact>
