@@ -12,7 +12,7 @@ Module Window
         fertilizer_calc.My.MyProject.Forms.all_forms = Nothing
         Dim form = fertilizer_calc.My.MyProject.Forms.all_forms
         form.Show()
-        ' Each new window of a process opens lower on the screen; the program's one window is at the top.
+        ' Each new window of a process opens lower on the screen than the last; the program has one.
         form.Location = Point.Empty
         Application.DoEvents()
         Return form
