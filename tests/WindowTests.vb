@@ -36,7 +36,12 @@ Public Class WindowTests
             items(2).PerformClick()
             Assert.Equal(fertilizer_calc.My.Resources.reading, File.ReadAllBytes(Path.Combine(Window.Folder, "test.pdf")))
             Assert.Contains("Copyright ©2020. Alex Example.", Window.Message(Sub() items(3).PerformClick()))
-            Assert.Equal({"test1.pdf", "test.pdf"}, File.ReadAllLines(opened))
+            ' Each opener runs in its own process, so they may note their files in either order.
+            Dim until = Date.Now.AddSeconds(5)
+            Do While (Not File.Exists(opened) OrElse File.ReadAllLines(opened).Length < 2) AndAlso Date.Now < until
+                Window.Wait(0.1)
+            Loop
+            Assert.Equal({"test.pdf", "test1.pdf"}, File.ReadAllLines(opened).OrderBy(Function(name) name))
         Next
     End Sub
 End Class
