@@ -536,11 +536,12 @@ Partial Public Class all_forms
             For Each dgvR1 As DataGridViewRow In Crop_info.Rows
                 i += 1
                 Dim Cell As DataGridViewCheckBoxCell = CType(dgvR1.Cells(Check_burn.Name), DataGridViewCheckBoxCell)
-                ' The Nothing check covers unchecked cells. Grid row 0 maps to burning(1). burning
-                ' is only ever set to 1 here, so a box cleared after an earlier run keeps its slot
-                ' at 1 until restart.
+                ' The Nothing check covers unchecked cells. Grid row 0 maps to burning(1). A box
+                ' cleared after an earlier run sets its slot back to 0.
                 If Not Cell.Value Is Nothing AndAlso Cell.Value = True Then
                     burning(i) = 1
+                Else
+                    burning(i) = 0
                 End If
             Next
 

@@ -97,7 +97,7 @@ Module fertilizer_1
         If strategy = 1 Or strategy = 2 Then
             p_target = P_min_v(n_type_soil)
             k_target = k_min_v(n_type_soil)
-            k_convert = f_convert_p(n_type_soil)
+            k_convert = f_convert_k(n_type_soil)
         Else
             p_target = P_min_bal(n_type_soil)
             k_target = k_min_bal(n_type_soil)
@@ -133,7 +133,9 @@ Module fertilizer_1
         ' yields Infinity or NaN, not an exception.
         dmr_ncl = dmh_ncl * (1 - h_i(j)) / h_i(j)
         dmh_prev = y(m) * dmh(m)
-        Dim dmr_prev As Single = dmh_ncl * (1 - h_i(j)) / h_i(j)
+        ' The previous crop's own residue; soilless's substrate row has no harvest index and leaves
+        ' none.
+        Dim dmr_prev As Single = If(h_i(m) = 0, 0, dmh_prev * (1 - h_i(m)) / h_i(m))
         n_h_ncl = dmh_ncl * avg
         n_r_ncl = dmr_ncl * n_res(j)
         n_h_prev = dmh_prev * avg_prev
@@ -210,9 +212,10 @@ Module fertilizer_1
                 End If
             Else
                 ' Strategies 2 and 3 replace removal and add build-up below target, replace
-                ' removal below twice the target and half of it beyond.
+                ' removal below twice the target and half of it beyond. A removal that alone
+                ' reaches the yearly 100 leaves no room for build-up, so it is replaced only.
                 i = 1
-                If P_conc_soil < p_target Then
+                If P_conc_soil < p_target And p_r_ncl < 100 Then
                     Do
                         p_max = p_r_ncl + 10 * den_soil * P_conc_soil_layer / i * (p_target - P_conc_soil)
                         If Not (p_max > 100) Then Exit Do
@@ -246,7 +249,8 @@ Module fertilizer_1
                 End If
             Else
                 i = 1
-                If K_conc_soil < k_target Then
+                ' As for P, with the yearly 275.
+                If K_conc_soil < k_target And k_r_ncl < 275 Then
                     Do
                         k_max = k_r_ncl + 10 * den_soil * P_conc_soil_layer * k_convert / i * (k_target - K_conc_soil)
                         If Not (k_max > 275) Then Exit Do

@@ -62,8 +62,9 @@ Public Class CropTabTests
     <Fact>
     Sub Play_gives_the_rotations_N_P_K_and_starts_output_csv()
         ' Wheat after chickpea, by hand from fertilizer_1: dry matter 6000 * 0.88 = 5280, residue
-        ' 5280 * 0.55 / 0.45 = 6453.3; N = (10 + 1.2 * (5280 * 0.017 + 6453.3 * 0.0055)
-        ' - 0.9 * 0.5 * 6453.3 * 0.010 - 0.2 * (1800 * 0.030 + 6453.3 * 0.010) - 10) / 0.9 = 108.4;
+        ' 5280 * 0.55 / 0.45 = 6453.3; the chickpea's 3375 leave 3375 * 0.6 / 0.4 = 5062.5; N = (10
+        ' + 1.2 * (5280 * 0.017 + 6453.3 * 0.0055) - 0.9 * 0.5 * 5062.5 * 0.010 - 0.2 * (3375 *
+        ' 0.030 + 5062.5 * 0.010) - 10) / 0.9 = 107.9;
         ' P 12 lies between the target 10 and 20, so P = removal 5280 * 0.0038 + 6453.3 * 0.5 * 0.0007
         ' = 22.3; K 150 is not below 150, so K = 5280 * 0.0045 + 6453.3 * 0.5 * 0.012 = 62.5.
         Dim form = Window.TwoCropRotation()
@@ -105,21 +106,21 @@ Public Class CropTabTests
     <Fact>
     Sub A_crop_with_no_N_range_takes_its_own_N()
         ' Lettuce has no N range, so strategy 2 takes its N 3.5 %: the heads hold 30000 * 0.05 *
-        ' 0.035 = 52.5 kg, and N = (10 + 1.2 * (52.5 + 11.25) - 0.5 * 0.5 * 2.06 - 0.2 * (89.76 +
-        ' 2.06) - 10) / 0.9 = 64.0.
+        ' 0.035 = 52.5 kg, and after wheat's 89.76 kg N and 6453.3 * 0.0055 = 35.49 in its straw,
+        ' N = (10 + 1.2 * (52.5 + 11.25) - 0.5 * 0.5 * 35.49 - 0.2 * (89.76 + 35.49) - 10) / 0.9 = 47.3.
         Dim form = Window.Open()
         Window.AddCrops(form, "Wheat", 6000, "Lettuce", 30000)
         form.P_soil.Value = 30
         form.K_soil.Value = 400
         form.strat.SelectedIndex = 1
         form.Button2.PerformClick()
-        Assert.Equal(" 64", form.NPK_dgv.Item(2, 0).Value)
+        Assert.Equal(" 47", form.NPK_dgv.Item(2, 0).Value)
     End Sub
 
     <Fact>
     Sub Build_up_legume_fixation_and_burning_rules()
         ' Strategy 1 on sand builds soil K from 50 up to 100 over i years until a year's dose is at
-        ' most 275: 10 * 1.68 * 0.3 * 1.1 * 50 = 277.2 / 2 = 138.6; P from 2 to 8 in one year:
+        ' most 275: 10 * 1.68 * 0.3 * 1.2 * 50 = 302.4 / 2 = 151.2; P from 2 to 8 in one year:
         ' 10 * 1.68 * 0.3 * 6 = 30.2.
         Dim form = Window.Open()
         Window.AddCrops(form, "Wheat", 6000, "Maize", 10000)
@@ -128,20 +129,35 @@ Public Class CropTabTests
         form.soil_type_num_cb.SelectedIndex = 0
         form.strat.SelectedIndex = 0
         form.Button2.PerformClick()
-        Assert.Equal({" 209", " 30", " 139"}, {form.NPK_dgv.Item(2, 0).Value, form.NPK_dgv.Item(3, 0).Value, form.NPK_dgv.Item(4, 0).Value})
+        Assert.Equal({" 216", " 30", " 151"}, {form.NPK_dgv.Item(2, 0).Value, form.NPK_dgv.Item(3, 0).Value, form.NPK_dgv.Item(4, 0).Value})
+
+        ' Strategy 2 replaces a removal that alone passes a year's 100 P or 275 K, with no build-up:
+        ' P 26400 * 0.0038 + 32266.7 * 0.5 * 0.0007 = 111.6, K 26400 * 0.0045 + 32266.7 * 0.5 *
+        ' 0.012 = 312.4.
+        form = Window.Open()
+        Window.AddCrops(form, "Wheat", 30000)
+        form.P_soil.Value = 2
+        form.K_soil.Value = 50
+        form.strat.SelectedIndex = 1
+        form.Button2.PerformClick()
+        Assert.Equal({" 112", " 312"}, {form.NPK_dgv.Item(3, 0).Value, form.NPK_dgv.Item(4, 0).Value})
 
         ' Alfalfa fixes 90 % of its need with organic matter under 3 %: (10 + 1.2 * 362.1
-        ' - 0.25 * 10.5 - 0.2 * 121.4 - 10 - 391.1) / 0.9 = 18.4.
+        ' - 0.25 * 35.5 - 0.2 * 146.4 - 10 - 391.1) / 0.9 = 5.9.
         form = Window.Open()
         Window.AddCrops(form, "Wheat", 6000, "Alfalfa", 12000)
         form.Button2.PerformClick()
-        Assert.Equal(" 18", form.NPK_dgv.Item(2, 0).Value)
+        Assert.Equal(" 6", form.NPK_dgv.Item(2, 0).Value)
 
-        ' Burning the maize residue before wheat takes away its credit 0.5 * 0.5 * 6453.3 * 0.008.
+        ' Burning the maize residue before wheat takes away its credit 0.5 * 0.5 * 8600 * 0.008, and
+        ' clearing the box gives it back.
         form = Window.Open()
         Window.AddCrops(form, "Maize", 10000, "Wheat", 6000)
         form.Crop_info.Item(8, 0).Value = True
         form.Button2.PerformClick()
-        Assert.Equal(" 156", form.NPK_dgv.Item(2, 0).Value)
+        form.TabControl1.SelectedIndex = 0
+        form.Crop_info.Item(8, 0).Value = False
+        form.Button2.PerformClick()
+        Assert.Equal({" 152", " 133"}, {form.NPK_dgv.Item(2, 0).Value, form.NPK_dgv.Item(2, 1).Value})
     End Sub
 End Class

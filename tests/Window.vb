@@ -31,7 +31,7 @@ Module Window
     ''' and tillage, taken to the NPK row with ▶.</summary>
     Function TwoCropRotation() As fertilizer_calc.all_forms
         Dim form = Open()
-        AddCrops(form, "Chickpea", 2000, "Wheat", 6000)
+        AddCrops(form, "Chickpea", 3750, "Wheat", 6000)
         form.P_soil.Value = 12
         form.K_soil.Value = 150
         form.OrgMat.Value = 2
