@@ -146,6 +146,7 @@ Partial Public Class all_forms
                             row(j) = vals(j - colIndex)
                         End If
                     Next
+                    Me.water_comp_dgv.Rows.Add(row)
                 End If
             Next
         Catch ex As Exception
@@ -349,9 +350,9 @@ Partial Public Class all_forms
 
     Private Sub Button_p_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button_p.Click
 
-        ' The capture is square, Me.Width on both sides, taken from the form's top-left corner. A
-        ' form taller than it is wide loses its lower part.
-        mPrintBitMap = New Bitmap(Me.Width, Me.Width)
+        ' The capture is the form's size, taken from its top-left corner; the last one is freed.
+        If mPrintBitMap IsNot Nothing Then mPrintBitMap.Dispose()
+        mPrintBitMap = New Bitmap(Me.Width, Me.Height)
         ' Mono's DrawToBitmap paints the form's background alone, without its controls, so the
         ' window is copied from the screen as the user sees it: the part of the window that is on
         ' the screen, as Mono's copy fails on any part that is not.

@@ -34,10 +34,10 @@ Partial Public Class all_forms
         p_rate_corr = 0
         as1 = ""
 
-        ' Clears slots 1..20 of cases 0..20. Slot 0, the acid, is not cleared here; it is written
-        ' below only when the column-2 water reading exceeds 0.5.
+        ' Clears slots 0..20 of cases 0..20. Slot 0, the acid, is written below only when the
+        ' column-2 water reading exceeds 0.5.
         For ijk = 0 To 20
-            For j = 1 To 20
+            For j = 0 To 20
                 index_product(ijk, j) = 0
                 rate_product(ijk, j) = 0
                 name_product(ijk, j) = ""
@@ -151,6 +151,7 @@ Partial Public Class all_forms
                 End If
                 ' Sulfate is divalent, hence 16 rather than 32 per 1000 per equivalent.
                 Ft = Ft - zz_s * 0.016 * irrigation_nad.Value
+                acid_s = zz_s * 0.016 * irrigation_nad.Value
 
                 ' Halved because one mole of sulfuric acid gives two equivalents. Example: reading
                 ' 3.0 gives 1.25*98/0.53/1.58/1000 = 0.146.
@@ -162,7 +163,6 @@ Partial Public Class all_forms
                     as1 = "SO4H2 53%"
                     GoTo label1
                 End If
-                acid_s = zz_s * 0.016 * irrigation_nad.Value
                 If (acid_clb.SelectedIndex = 1 Or acid_clb.SelectedIndex = 2) Then
                     zz_p = ph_irr - 0.5
                 Else
@@ -585,9 +585,9 @@ label1:
                 c_mol(12) = c_mol(12) + cmn(index_product(ijk, prod)) * rate_product(ijk, prod) / 54.94
                 c_mol(13) = c_mol(13) + cfe(index_product(ijk, prod)) * rate_product(ijk, prod) / 55.85
                 c_mol(14) = c_mol(14) + cb(index_product(ijk, prod)) * rate_product(ijk, prod) / 10.8
-                c_mol(15) = c_mol(15) + cb(index_product(ijk, prod)) * rate_product(ijk, prod) / 96
-                c_mol(16) = c_mol(16) + cb(index_product(ijk, prod)) * rate_product(ijk, prod) / 63.55
-                c_mol(17) = c_mol(17) + cb(index_product(ijk, prod)) * rate_product(ijk, prod) / 65.4
+                c_mol(15) = c_mol(15) + cmo(index_product(ijk, prod)) * rate_product(ijk, prod) / 96
+                c_mol(16) = c_mol(16) + ccu(index_product(ijk, prod)) * rate_product(ijk, prod) / 63.55
+                c_mol(17) = c_mol(17) + czn(index_product(ijk, prod)) * rate_product(ijk, prod) / 65.4
             Next
 
             ' Pairs include the acid in slot 0 and only count when both rates are positive. They
@@ -732,6 +732,7 @@ label1:
                 End If
             Else
                 str_cost = ""
+                cost_code = "0000"
             End If
 
             TabControl1.SelectedIndex = 2

@@ -23,9 +23,10 @@ Public Class FertigationTabTests
     <Fact>
     Sub Ctrl_C_and_Ctrl_V_copy_and_paste_the_water_row()
         Dim form = Window.TwoCropRotation()
-        Clipboard.SetText("1" & vbTab & "2" & vbTab & "4" & vbCrLf)
+        Clipboard.SetText("1" & vbTab & "2" & vbTab & "4" & vbCrLf & "5" & vbTab & "6" & vbCrLf)
         Window.ClickAndPress(form.water_comp_dgv, 0, 0, "keydown ctrl", "key v", "keyup ctrl")
         Assert.Equal({"1", "2", "4", "0"}, Row(form.water_comp_dgv, 0).Take(4))
+        Assert.Equal({"5", "6", ""}, Row(form.water_comp_dgv, 1).Take(3))
 
         Window.ClickAndPress(form.water_comp_dgv, 2, 0, "keydown ctrl", "key c", "keyup ctrl")
         Assert.Equal("4", Clipboard.GetText())
@@ -94,11 +95,16 @@ Public Class FertigationTabTests
     <Fact>
     Sub Back_clears_the_results_and_numbers_the_next_alternative()
         Dim form = Window.TwoCropRotation()
+        form.water_comp_dgv.Item(2, 0).Value = "1.5"
+        form.acid_clb.SelectedIndex = 3
         form.Button3c.PerformClick()
         form.Button7.PerformClick()
         Assert.Equal(1, form.TabControl1.SelectedIndex)
         Assert.Equal(0, form.output_dgv.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+        ' Without bicarbonate to bring down, the next alternative doses no acid.
+        form.water_comp_dgv.Item(2, 0).Value = "0"
         form.Button3c.PerformClick()
+        Assert.Equal({"", ""}, Row(form.output_dgv, 0).Take(2))
         Assert.Contains("Alternative  2", Window.Csv())
     End Sub
 End Class
