@@ -310,7 +310,9 @@ Partial Public Class all_forms
         Dim hi_est_f, myfres_est_f As Single
 
         If (ComboBox1.SelectedIndex <> -1) Then
-            ' Incremented before the lookup, so the first added crop goes to slot 1.
+            ' Incremented before the lookup, so the first added crop goes to slot 1. Soilless keeps
+            ' one crop, so each one it adds goes to slot 1 before the move below.
+            If (Me.soilless_cb.Checked = True) Then i_n_rotation = 0
             i_n_rotation = i_n_rotation + 1 'add another crop to previously selected ones
 
             For ncrop = 1 To n_crops

@@ -90,12 +90,13 @@ Public Class CropTabTests
         Assert.Equal({"Wheat", " 6000", " 153", " 22", " 62"}, form.NPK_dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value.ToString()))
         Assert.Contains("Wheat,Yield  6000 kg/ha", Window.Csv())
 
-        ' Soilless tomato after the empty substrate row: no residue credit, base N or soil supply, so
-        ' N = 10 + 1.2 * (6000 * 0.023 + 4000 * 0.025) = 295.6; every residue is removed, so
-        ' P = 6000 * 0.004 + 4000 * 0.003 = 36 and K = 6000 * 0.037 + 4000 * 0.03 = 342.
+        ' Soilless tomato, which replaces the pepper picked first, after the empty substrate row: no
+        ' residue credit, base N or soil supply, so N = 10 + 1.2 * (6000 * 0.023 + 4000 * 0.025) =
+        ' 295.6; every residue is removed, so P = 6000 * 0.004 + 4000 * 0.003 = 36 and K = 6000 *
+        ' 0.037 + 4000 * 0.03 = 342.
         form = Window.Open()
         form.soilless_cb.Checked = True
-        Window.AddCrops(form, "Tomato", 100000)
+        Window.AddCrops(form, "Pepper", 0, "Tomato", 100000)
         form.Button2.PerformClick()
         Assert.Equal({"Tomato", " 100000", " 296", " 36", " 342"}, form.NPK_dgv.Rows(0).Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value.ToString()))
         Dim csv = Window.Csv()
