@@ -566,7 +566,9 @@ label1:
                 tot_cc(ijk) = tot_cc(ijk) + cca(index_product(ijk, prod)) * rate_product(ijk, prod) / dilution_factor_nad.Value * irrigation_nad.Value
                 tot_cmg(ijk) = tot_cmg(ijk) + cmg(index_product(ijk, prod)) * rate_product(ijk, prod) / dilution_factor_nad.Value * irrigation_nad.Value
                 tot_cs(ijk) = tot_cs(ijk) + cs(index_product(ijk, prod)) * rate_product(ijk, prod) / dilution_factor_nad.Value * irrigation_nad.Value
-                all_supplies(ijk) = all_supplies(ijk) + rate_product(ijk, prod) / dilution_factor_nad.Value * irrigation_nad.Value * price_product(index_product(ijk, prod))
+                ' A negative rate, left where the acid or another product already covers the
+                ' nutrient, is shown blank and costs nothing.
+                If (rate_product(ijk, prod) > 0) Then all_supplies(ijk) = all_supplies(ijk) + rate_product(ijk, prod) / dilution_factor_nad.Value * irrigation_nad.Value * price_product(index_product(ijk, prod))
                 ' Only positive rates add to the EC contribution, weighted by eqmol over eq_weight
                 ' of the product.
                 If (rate_product(ijk, prod) > 0) Then

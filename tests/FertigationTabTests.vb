@@ -73,6 +73,14 @@ Public Class FertigationTabTests
         Assert.Equal(Color.White, form.output_dgv.Item(6, 0).Style.BackColor)
         Dim costs = form.output_dgv.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CInt(r.Cells(14).Value)).ToArray()
         Assert.Equal(costs.OrderBy(Function(c) c), costs)
+
+        ' Bicarbonate 4 needs 3.5 * 0.014 * 3000 = 147 kg N of nitric acid, over the crop's 108: no
+        ' urea is left to buy, and the program costs the acid's 28.65 / 100 * 3000 * 0.40 = $344.
+        form.Button7.PerformClick()
+        form.water_comp_dgv.Item(2, 0).Value = "4"
+        form.Option_NPK_clb.SelectedIndex = 0
+        form.Button3c.PerformClick()
+        Assert.Equal({"NO3H", " 28.65", "", "", " 344"}, Row(form.output_dgv, 0).Take(4).Append(Row(form.output_dgv, 0)(14)))
     End Sub
 
     <Fact>
