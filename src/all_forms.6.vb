@@ -741,7 +741,8 @@ label1:
             ' Row layout: name/rate pairs for slots 0..6 in columns 0..13, then cost, EC, a blank
             ' column 16 that carries the solubility flag, and cost_code.
             Dim row As String() = {f_name(ijk, 0), f_rate(ijk, 0), f_name(ijk, 1), f_rate(ijk, 1), f_name(ijk, 2), f_rate(ijk, 2), f_name(ijk, 3), f_rate(ijk, 3), f_name(ijk, 4), f_rate(ijk, 4), f_name(ijk, 5), f_rate(ijk, 5), f_name(ijk, 6), f_rate(ijk, 6), str_cost, str_ec, "", cost_code}
-            output_dgv.Rows.Add(row)
+            ' Inserted on top, so the cases are the first rows even after an earlier run's rows.
+            output_dgv.Rows.Insert(ijk - 1, row)
 
         Next
 
@@ -749,8 +750,7 @@ label1:
 
         For ijk = 1 To ncases(Option_NPK_clb.SelectedIndex)
             For l = 0 To 6
-                ' Even columns hold names, odd columns rates. Row ijk-1 assumes the case rows are
-                ' the first rows of output_dgv.
+                ' Even columns hold names, odd columns rates. Case ijk is row ijk-1.
                 c_column_name = 2 * l
                 f_column_name = 2 * l + 1
                 output_dgv(c_column_name, ijk - 1).ToolTipText = name_product(ijk, l)

@@ -47,10 +47,17 @@ Public Class FertigationTabTests
         Assert.Contains("Alternative  1" & vbLf & vbLf & "Dilution factor 100", csv)
         Assert.Contains(vbLf & ",,Urea, 7.73,,,,,,,,,,, 93,,," & vbLf & ",,NH4 NO3, 10.29,,,,,,,,,,, 139, .13,," & vbLf, csv)
 
-        ' The same programs again, from tab 2 without ⫷, are duplicates and are removed.
+        ' The same programs again, from tab 2 without ⫷, are duplicates and are removed; others join
+        ' them in their own tanks' colours.
         form.TabControl1.SelectedIndex = 1
         form.Button3c.PerformClick()
         Assert.Equal({"Urea", "NH4 NO3"}, form.output_dgv.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(2).Value.ToString()))
+        form.TabControl1.SelectedIndex = 1
+        form.water_comp_dgv.Item(2, 0).Value = "1.5"
+        form.acid_clb.SelectedIndex = 3
+        form.Button3c.PerformClick()
+        Assert.Equal({Color.White, Color.White, Color.LightBlue, Color.LightBlue},
+                     form.output_dgv.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(0).Style.BackColor))
     End Sub
 
     <Fact>
