@@ -81,7 +81,7 @@ Public Class FertigationTabTests
         Dim costs = form.output_dgv.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CInt(r.Cells(14).Value)).ToArray()
         Assert.Equal(costs.OrderBy(Function(c) c), costs)
 
-        ' Bicarbonate 4 needs 3.5 * 0.014 * 3000 = 147 kg N of nitric acid, over the crop's 108: no
+        ' Nitric acid for bicarbonate 4 brings 3.5 * 0.014 * 3000 = 147 kg N, over the crop's 108: no
         ' urea is left to buy, and the program costs the acid's 28.65 / 100 * 3000 * 0.40 = $344.
         form.Button7.PerformClick()
         form.water_comp_dgv.Item(2, 0).Value = "4"
