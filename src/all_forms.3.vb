@@ -237,32 +237,32 @@ Partial Public Class all_forms
         Me.output_dgv.Sort(output_dgv.Columns(17), System.ComponentModel.ListSortDirection.Ascending)
     End Sub
     Private Sub Button2c_Click_1(sender As Object, e As EventArgs) Handles Button2c.Click
-        Dim P_sol, K_sol, S_sol As Single
+        Dim N_sol, P_sol, S_sol As Single
         Dim i As Integer
         Dim okies(4) As Boolean
         Dim acid_status(4) As String
         Dim note As String
         Dim s_acid As Integer = 2
-        P_sol = NPK_dgv.Item(2, 0).Value
-        K_sol = NPK_dgv.Item(3, 0).Value
+        N_sol = NPK_dgv.Item(2, 0).Value
+        P_sol = NPK_dgv.Item(3, 0).Value
         S_sol = fertilizer_1.sulfur(s_acid)
         ' Row 0 must hold numbers in columns 2 and 7, because CDbl throws on an empty or
         ' non-numeric cell and nothing in this handler catches it.
-        Dim Cali As Single = CDbl(Me.water_comp_dgv.Item(2, 0).Value.ToString)
-        Dim ec_s As Single = CDbl(Me.water_comp_dgv.Item(7, 0).Value.ToString)
-        ' Each acid amount is (Cali - 0.5) × factor × irrigation depth. For example, Cali 3.5 and
-        ' depth 10 give 3 × 0.016 × 10 = 0.48 here, 0.42 for NO3H and 3 × 0.031 / 3 × 10 = 0.31
-        ' for SO4H2. A Cali below 0.5 makes all three negative.
-        Dim PO4H As Single = (Cali - 0.5) * 0.016 * CDbl(Me.irrigation_nad.Value.ToString)
-        Dim NO3H As Single = (Cali - 0.5) * 0.014 * CDbl(Me.irrigation_nad.Value.ToString)
-        Dim SO4H2 As Single = (Cali - 0.5) * 0.031 / 3 * CDbl(Me.irrigation_nad.Value.ToString)
+        Dim hco3_irr As Single = CDbl(Me.water_comp_dgv.Item(2, 0).Value.ToString)
+        Dim ca_irr As Single = CDbl(Me.water_comp_dgv.Item(7, 0).Value.ToString)
+        ' Each acid brings (HCO3 - 0.5) × its nutrient per meq × irrigation depth. For example,
+        ' HCO3 3.5 and depth 10 give 3 × 0.016 × 10 = 0.48 of S here, 0.42 of N for NO3H and
+        ' 3 × 0.031 / 3 × 10 = 0.31 of P for PO4H3. An HCO3 below 0.5 makes all three negative.
+        Dim SO4H2 As Single = (hco3_irr - 0.5) * 0.016 * CDbl(Me.irrigation_nad.Value.ToString)
+        Dim NO3H As Single = (hco3_irr - 0.5) * 0.014 * CDbl(Me.irrigation_nad.Value.ToString)
+        Dim PO4H3 As Single = (hco3_irr - 0.5) * 0.031 / 3 * CDbl(Me.irrigation_nad.Value.ToString)
         ' vs must hold at least 148 entries for this lookup.
-        If ec_s > 0 Or Me.Option_NPK_clb.SelectedIndex = 3 Then note = vs(147) Else note = ""
-        ' Each amount is checked against a different limit: PO4H against S_sol, NO3H against
-        ' P_sol, and SO4H2 against K_sol, which sets slots 1 and 2 together.
-        If PO4H < S_sol Then okies(4) = True Else okies(4) = False
-        If NO3H < P_sol Then okies(3) = True Else okies(3) = False
-        If SO4H2 < K_sol Then
+        If ca_irr > 0 Or Me.Option_NPK_clb.SelectedIndex = 3 Then note = vs(147) Else note = ""
+        ' Each acid's nutrient is checked against the crop's need of it; the P check sets slots 1
+        ' and 2 together.
+        If SO4H2 < S_sol Then okies(4) = True Else okies(4) = False
+        If NO3H < N_sol Then okies(3) = True Else okies(3) = False
+        If PO4H3 < P_sol Then
             okies(2) = True
             okies(1) = True
         Else

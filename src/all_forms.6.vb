@@ -25,7 +25,7 @@ Partial Public Class all_forms
         Dim name_fertp(7) As String
         Dim as1 As String
         Dim all_potential(20) As Single
-        Dim ec_r_sol, ec_irr, zz, p_rate_corr, zz_p, drh, zz_s, Ft, ph_irr As Single
+        Dim ec_r_sol, ec_irr, zz, p_rate_corr, zz_p, drh, zz_s, Ft, hco3_irr As Single
         Dim tot_cn(20), tot_cp(20), tot_ck(20), tot_cc(20), tot_cmg(20), tot_cs(20), all_supplies(20) As Single
         Dim cost_acid As Single = 0
         Dim ne As String
@@ -35,7 +35,7 @@ Partial Public Class all_forms
         as1 = ""
 
         ' Clears slots 0..20 of cases 0..20. Slot 0, the acid, is written below only when the
-        ' column-2 water reading exceeds 0.5.
+        ' water's HCO3 exceeds 0.5.
         For ijk = 0 To 20
             For j = 0 To 20
                 index_product(ijk, j) = 0
@@ -85,7 +85,7 @@ Partial Public Class all_forms
         ' The sum of water columns 5..8 is divided by 10, the same scaling applied to
         ' all_potential, so both add into one EC figure.
         ec_irr = CSng(CDbl(water_comp_dgv.Item(5, 0).Value.ToString) + CDbl(water_comp_dgv.Item(6, 0).Value.ToString) + CDbl(water_comp_dgv.Item(7, 0).Value.ToString) + CDbl(water_comp_dgv.Item(8, 0).Value.ToString)) / 10
-        ph_irr = CDbl(water_comp_dgv.Item(2, 0).Value.ToString)
+        hco3_irr = CDbl(water_comp_dgv.Item(2, 0).Value.ToString)
 
         For m = 1 To 8
             For l = 0 To 4
@@ -101,14 +101,14 @@ Partial Public Class all_forms
         '
         '.............defining acid to be injected - dilute stock solution
         '
-        If (ph_irr > 0.5) Then
+        If (hco3_irr > 0.5) Then
             ' Index 5 is hydrochloric acid. Every other index falls through the nitric, sulfuric
             ' and phosphoric branches in turn, and each doses zero unless it is the selected one.
-            ' The dose is proportional to the column-2 reading minus 0.5.
+            ' The dose is proportional to the water's HCO3 minus 0.5.
             If (acid_clb.SelectedIndex = 5) Then
-                clh = ph_irr - 0.5
+                clh = hco3_irr - 0.5
                 ' Equivalents times 36.5, over 36.5 % strength and 1.19 density, give acid volume
-                ' per unit of stock. Example: reading 3.0 gives 2.5*36.5/0.365/1.19/1000 = 0.210,
+                ' per unit of stock. Example: HCO3 3.0 gives 2.5*36.5/0.365/1.19/1000 = 0.210,
                 ' and a dilution factor of 100 makes it 21.0.
                 p_rate_corr = clh * 36.5 / 0.365 / 1.19 / 1000 * dilution_factor_nad.Value
                 ' Dividing by the dilution factor turns the stock rate back into an amount per
@@ -122,7 +122,7 @@ Partial Public Class all_forms
             Else
                 clh = 0
                 If (acid_clb.SelectedIndex = 3) Then
-                    zz = ph_irr - 0.5
+                    zz = hco3_irr - 0.5
                 Else
                     zz = 0
                 End If
@@ -131,7 +131,7 @@ Partial Public Class all_forms
                 ' recomputes Nt from the grid.
                 Nt = Nt - zz * 0.014 * irrigation_nad.Value
 
-                ' Example: reading 3.0 gives 2.5*63/0.57/1.35/1000 = 0.205 per unit of stock
+                ' Example: HCO3 3.0 gives 2.5*63/0.57/1.35/1000 = 0.205 per unit of stock
                 ' before the dilution factor.
                 p_rate_corr = zz * 63 / 0.57 / 1.35 / 1000 * dilution_factor_nad.Value
                 cost_acid = p_rate_corr * irrigation_nad.Value * price_product(15) / dilution_factor_nad.Value
@@ -145,7 +145,7 @@ Partial Public Class all_forms
                     GoTo label1
                 End If
                 If (acid_clb.SelectedIndex = 4) Then
-                    zz_s = ph_irr - 0.5
+                    zz_s = hco3_irr - 0.5
                 Else
                     zz_s = 0
                 End If
@@ -153,7 +153,7 @@ Partial Public Class all_forms
                 Ft = Ft - zz_s * 0.016 * irrigation_nad.Value
                 acid_s = zz_s * 0.016 * irrigation_nad.Value
 
-                ' Halved because one mole of sulfuric acid gives two equivalents. Example: reading
+                ' Halved because one mole of sulfuric acid gives two equivalents. Example: HCO3
                 ' 3.0 gives 1.25*98/0.53/1.58/1000 = 0.146.
                 p_rate_corr = zz_s / 2 * 98 / 0.53 / 1.58 / 1000 * dilution_factor_nad.Value
                 cost_acid = p_rate_corr * irrigation_nad.Value * price_product(16) / dilution_factor_nad.Value
@@ -164,7 +164,7 @@ Partial Public Class all_forms
                     GoTo label1
                 End If
                 If (acid_clb.SelectedIndex = 1 Or acid_clb.SelectedIndex = 2) Then
-                    zz_p = ph_irr - 0.5
+                    zz_p = hco3_irr - 0.5
                 Else
                     zz_p = 0
                 End If
