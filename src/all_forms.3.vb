@@ -253,9 +253,9 @@ Partial Public Class all_forms
         ' Each acid brings (HCO3 - 0.5) × its nutrient per meq × irrigation depth. For example,
         ' HCO3 3.5 and depth 10 give 3 × 0.016 × 10 = 0.48 of S here, 0.42 of N for NO3H and
         ' 3 × 0.031 / 3 × 10 = 0.31 of P for PO4H3. An HCO3 below 0.5 makes all three negative.
-        Dim SO4H2 As Single = (hco3_irr - 0.5) * 0.016 * CDbl(Me.irrigation_nad.Value.ToString)
-        Dim NO3H As Single = (hco3_irr - 0.5) * 0.014 * CDbl(Me.irrigation_nad.Value.ToString)
-        Dim PO4H3 As Single = (hco3_irr - 0.5) * 0.031 / 3 * CDbl(Me.irrigation_nad.Value.ToString)
+        Dim SO4H2 As Single = (hco3_irr - 0.5) * 0.016 * Me.irrigation_nad.Value
+        Dim NO3H As Single = (hco3_irr - 0.5) * 0.014 * Me.irrigation_nad.Value
+        Dim PO4H3 As Single = (hco3_irr - 0.5) * 0.031 / 3 * Me.irrigation_nad.Value
         ' vs must hold at least 148 entries for this lookup.
         If ca_irr > 0 Or Me.Option_NPK_clb.SelectedIndex = 3 Then note = vs(147) Else note = ""
         ' Each acid's nutrient is checked against the crop's need of it; the P check sets slots 1

@@ -62,10 +62,8 @@ Partial Public Class all_forms
             '''''' info about soil
             If (soilless_cb.Checked <> True) Then
                 i = 0
-                ' Multiplying a Single by the String from ToString relies on Option Strict Off and
-                ' converts the text back using the current culture.
-                P_conc_soil = factor_option_P(P_method_cb.SelectedIndex) * Me.P_soil.Value.ToString
-                som = Me.OrgMat.Value.ToString
+                P_conc_soil = factor_option_P(P_method_cb.SelectedIndex) * Me.P_soil.Value
+                som = Me.OrgMat.Value
                 s_value = "*** " & vs(12)
                 writeFile.WriteLine(s_value)
                 s_value = ""
@@ -288,8 +286,7 @@ Partial Public Class all_forms
 
         Dim message As String = strcred1 & Environment.NewLine & strcred2 & Environment.NewLine & strcred3 & Environment.NewLine & strcred4
         Dim THISTEXT As String = message & Environment.NewLine & Environment.NewLine & str2 & Environment.NewLine & Environment.NewLine & direc
-        Dim caption As String = credits
-        Dim result = MessageBox.Show(THISTEXT, caption)
+        MessageBox.Show(THISTEXT, credits)
     End Sub
 
     Private Sub Crop_info_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
@@ -304,8 +301,6 @@ Partial Public Class all_forms
 
         Dim zeros = "0"
         Dim string1 As String = ""
-        Dim index As Integer
-        Dim n_per_type As Integer = crops_per_type(index)
         Dim ncrop As Integer
         Dim hi_est_f, myfres_est_f As Single
 

@@ -10,8 +10,6 @@ Partial Public Class all_forms
     ''' grids that list them are filled.
     ''' </summary>
     Private Sub control_fa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Dim obj As New PrintDocument
-        Dim defPrinterName As String = obj.PrinterSettings.PrinterName
         Dim i As Integer
         Dim temp5() As String
         ' vs(i + 1) holds resource line i, so text indexes are 1-based: vs(1) is the first line.

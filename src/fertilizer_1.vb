@@ -46,7 +46,6 @@ Module fertilizer_1
         Dim SOMs() As Single = {0, 0.2, 0.15, 0.1, 0.08, 0.05, 0.02} 'values of som proportion
         Dim dmh_ncl, dmr_ncl, dmh_prev, n_h_ncl, n_r_ncl, n_h_prev, n_r_prev, fco2_ncl, n_fert_ncl As Single
         Dim p_r_ncl, k_r_ncl, p_max, k_max As Single
-        Dim ssyy As String = CurDir()
 
         n_rotation = 2
         som = all_forms.som
