@@ -1,5 +1,4 @@
-''' <summary>Tab 1: start (J1), pick a crop (J2), add it (J3), the single-choice lists (J4) and the
-''' N, P, K needs (J5).</summary>
+''' <summary>Tab 1: start, pick a crop, add it, the single-choice lists and the N, P, K needs.</summary>
 Public Class CropTabTests
 
     <Fact>

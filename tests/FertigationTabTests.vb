@@ -1,5 +1,5 @@
-''' <summary>Tabs 2 and 3: check acid (J6), copy and paste the water (J7), the fertigation programs
-''' (J8) and another alternative (J9), all from the two-crop rotation's N 108, P 22, K 62.</summary>
+''' <summary>Tabs 2 and 3: check acid, copy and paste the water, the fertigation programs and
+''' another alternative, all from the two-crop rotation's N 108, P 22, K 62.</summary>
 Public Class FertigationTabTests
 
     Private Shared Function Row(grid As DataGridView, index As Integer) As String()

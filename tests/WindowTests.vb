@@ -1,4 +1,4 @@
-''' <summary>Print (J10) and the Info menu of each tab (J13 to J16).</summary>
+''' <summary>Print and the Info menu of each tab.</summary>
 Public Class WindowTests
 
     <Fact>
