@@ -1,6 +1,5 @@
 Option Explicit On
 Option Infer On
-Imports System.Drawing.Printing
 Partial Public Class all_forms
     Inherits System.Windows.Forms.Form
 
